@@ -12,6 +12,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScopeAttribute()>
     Public Class help_healthreport_aspx
         Inherits Global.help_healthreport
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' Set by the first instance in the application domain. Until then every constructor
