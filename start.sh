@@ -17,7 +17,7 @@ if [ "$status" != online ]; then
   pg_ctlcluster "$version" "$cluster" start
   touch "$top/.run/postgres-started"
 fi
-as_postgres() { runuser -u postgres -- psql -v ON_ERROR_STOP=1 -qtA -c "$1"; }
+as_postgres() { PGOPTIONS="-c client_min_messages=warning" runuser -u postgres -- psql -v ON_ERROR_STOP=1 -qtA -c "$1"; }
 if [ -z "$(as_postgres "SELECT 1 FROM pg_roles WHERE rolname = 'healthreport'")" ]; then
   as_postgres "CREATE ROLE healthreport LOGIN PASSWORD 'healthreport'"
 fi
