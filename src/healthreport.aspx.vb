@@ -38,17 +38,17 @@ Public Class help_healthreport
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
+        litHead.Text = Environment.NewLine & Common.ReturnCSSStyling()
+
+        ' Admin Check
+        If Session("UserIsAdministrator") <> True Then
+            ' Passing True ends the response, so a non-administrator never reaches the report
+            ' queries below, nor the Save handler on a postback.
+            Page.Response.Redirect("/error/nonsecurityadmin.aspx", True)
+        End If
+
         If Not Page.IsPostBack Then
-            Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
-            litHead.Text = Environment.NewLine & Common.ReturnCSSStyling()
-
-            ' Admin Check
-            If Session("UserIsAdministrator") <> True Then
-                ' Passing True ends the response, so a non-administrator never reaches the report
-                ' queries below.
-                Page.Response.Redirect("/error/nonsecurityadmin.aspx", True)
-            End If
-
             ' Load the threshold before building the report, because the log-size check reads it
             ' back from this text box.
             HealthSQLLogSize.Text = SystemSetting.GetHealthSQLLogSize()

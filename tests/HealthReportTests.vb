@@ -92,6 +92,15 @@ Public Class HealthReportTests
         Dim response As HttpResponseMessage = Await OpenReportAsync(NewClient(8081))
         Assert.Equal("/error/nonsecurityadmin.aspx", response.Headers.Location.OriginalString)
         Assert.DoesNotContain("ErrorConsoleStatus", Await response.Content.ReadAsStringAsync())
+
+        ' A postback from a session that has not signed in is sent to sign in, and Save stores nothing.
+        SetDatabase(0, 0, 0, 1000)
+        response = Await PostBackAsync(NewClient(), Await LoadReportAsync(NewClient()), "SaveButton", "1")
+        Assert.StartsWith("/logon.aspx", response.Headers.Location.OriginalString)
+        Using connection As New NpgsqlConnection(ConnectionString)
+            connection.Open()
+            Assert.Equal(1000, New NpgsqlCommand("SELECT HealthSQLLogSize FROM SystemSettings", connection).ExecuteScalar())
+        End Using
     End Function
 
     <Fact>
