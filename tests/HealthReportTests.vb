@@ -97,10 +97,7 @@ Public Class HealthReportTests
         SetDatabase(0, 0, 0, 1000)
         response = Await PostBackAsync(NewClient(), Await LoadReportAsync(NewClient()), "SaveButton", "1")
         Assert.StartsWith("/logon.aspx", response.Headers.Location.OriginalString)
-        Using connection As New NpgsqlConnection(ConnectionString)
-            connection.Open()
-            Assert.Equal(1000, New NpgsqlCommand("SELECT HealthSQLLogSize FROM SystemSettings", connection).ExecuteScalar())
-        End Using
+        Assert.Contains("value=""1000""", Await LoadReportAsync(NewClient()))
     End Function
 
     <Fact>
