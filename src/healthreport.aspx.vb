@@ -75,7 +75,7 @@ Public Class help_healthreport
 
         Dim _count As Integer = 0
 
-        _count = ErrorConsole.CountErrorConsoleerrors()
+        _count = ErrorConsole.CountErrorConsoleErrors()
         If _count = 1 Then
             ErrorConsoleStatus.Text = "There is " & _count.ToString() & " error in the error console."
         Else

@@ -5,7 +5,7 @@ Namespace Passwordstate
         ''' <summary>
         ''' The number of errors in the error console.
         ''' </summary>
-        Public Shared Function CountErrorConsoleerrors() As Integer
+        Public Shared Function CountErrorConsoleErrors() As Integer
             Return Common.ExecuteScalar("SELECT COUNT(*) FROM ErrorConsole")
         End Function
 
