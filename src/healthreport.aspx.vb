@@ -73,9 +73,7 @@ Public Class help_healthreport
     ''' </summary>
     Public Sub QueryHealthReportInformation()
 
-        Dim _count As Integer = 0
-
-        _count = ErrorConsole.CountErrorConsoleErrors()
+        Dim _count As Integer = ErrorConsole.CountErrorConsoleErrors()
         If _count = 1 Then
             ErrorConsoleStatus.Text = "There is " & _count.ToString() & " error in the error console."
         Else
@@ -145,9 +143,8 @@ Public Class help_healthreport
         Else
             DBLogRecommendationLabel.ForeColor = Color.Red
 
-            Dim _recommendation As String = ""
             ' The label renders this text as HTML, so the br tags become line breaks.
-            _recommendation = "Your transaction log file appears to be larger than expected, meaning that possibly you are not backing up the Passwordstate database correctly. Please consider the following:<br><br>"
+            Dim _recommendation As String = "Your transaction log file appears to be larger than expected, meaning that possibly you are not backing up the Passwordstate database correctly. Please consider the following:<br><br>"
             _recommendation &= "1. Create a Maintenance Plan in SQL which backs up the transaction log, and shrinks it at the same time<br>"
             _recommendation &= "2. Consider the use of SQL commands like 'DBCC SHRINKDATABASE' to shrink the file<br>"
             _recommendation &= "3. If you do not require point in time recovery throughout the day via transaction log restores, then you can enable a 'Simple' Recovery mode for your database, and then run the DBCC SHRINKDATABASE command."
@@ -172,7 +169,7 @@ Public Class help_healthreport
         ' apostrophe.
         Dim strAlert As String = "displayPopupMessage('" & "Setting Successfully Saved." & "');"
         ' A second registration with the same type and key in one request is ignored.
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", strAlert.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", strAlert, True)
 
     End Sub
 End Class
